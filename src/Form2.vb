@@ -1,7 +1,7 @@
 Imports rtaGlassEffectsLib
 Public Class Form2
     Private WithEvents Glass As New rtaGlassEffect
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'with that form, I will use a thicker top and bottom bars, a smaller left bar and a big right bar
         Glass.TopBarSize = 90
         Glass.BottomBarSize = 10
