@@ -2,14 +2,14 @@ Imports rtaGlassEffectsLib
 Public Class Form1
     Private WithEvents Glass As New rtaGlassEffect
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim frm As New Form2 'here I am displaying 3 other forms
-        Dim frm2 As New Form3
-        Dim frm3 As New Form4
+        Dim frm2 As New Form2 'here I am displaying 3 other forms
+        Dim frm3 As New Form3
+        Dim frm4 As New Form4
         ' Each example form has its own rtaGlassEffect and applies it in its own Load, so this
         ' form passes no glass state to them.
-        frm.Show()
         frm2.Show()
         frm3.Show()
+        frm4.Show()
         If rtaGlassEffect.GlassEnabled Then 'make sure the effect is enabled
             'the sizes can depend of each form, so go ahead and modify these as you like
             Glass.TopBarSize = 90
